@@ -114,6 +114,7 @@ Public Class FotoViewNET
     End Sub
     Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseToolStripMenuItem.Click
         PictureBox.ImageLocation = Nothing
+        PictureBox.Image = Nothing
     End Sub
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()

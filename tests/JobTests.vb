@@ -81,4 +81,12 @@ Public Class JobTests
         End Using
         Assert.Equal({"mspaint: started empty", "mspaint: " & image}, File.ReadAllLines(log))
     End Sub
+
+    <Fact>
+    Public Sub CloseRemovesThePicture()
+        Using form = Started("Normal", Picture("close", 40, 30))
+            form.CloseToolStripMenuItem.PerformClick()
+            Assert.Null(form.PictureBox.Image)
+        End Using
+    End Sub
 End Class
