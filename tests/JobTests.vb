@@ -16,7 +16,7 @@ Public Class JobTests
         Return file
     End Function
 
-    ' Creates and shows the main form with the given view mode saved and the given command line
+    ' Creates and shows the main form with the given view mode in My.Settings and the given command line
     ' arguments, then waits until what they name has loaded or failed.
     Private Shared Function Started(viewMode As String, ParamArray args() As String) As FotoViewNET
         My.Settings.viewMode = viewMode
