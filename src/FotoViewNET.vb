@@ -153,7 +153,7 @@ Public Class FotoViewNET
         FileName = fileDrop(0)
     End Sub
     Private Sub FotoViewNET_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
-        ' Without a Copy effect the drop is refused and DragDrop never fires.
-        e.Effect = DragDropEffects.Copy
+        ' Only files are accepted. Without a Copy effect the drop is refused and DragDrop never fires.
+        e.Effect = If(e.Data.GetDataPresent(DataFormats.FileDrop), DragDropEffects.Copy, DragDropEffects.None)
     End Sub
 End Class
