@@ -115,6 +115,10 @@ Public Class FotoViewNET
     Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseToolStripMenuItem.Click
         PictureBox.ImageLocation = Nothing
         PictureBox.Image = Nothing
+        FileName = Nothing
+        StatusPic.BackgroundImage = My.Resources.Caution
+        Status.Text = "Open an image"
+        FilenameStatus.Text = "None"
     End Sub
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
