@@ -89,7 +89,6 @@ Public Class FotoViewNET
         uLoc = e.Location
     End Sub
     Private Sub Edit_Tbi_Click(sender As Object, e As EventArgs) Handles Edit_Tbi.Click, OpenInMspaintToolStripMenuItem.Click
-        Dim FProc As New ProcessStartInfo
         ' The quotes keep a path with spaces as one argument. With no file, Paint starts empty.
         Process.Start("mspaint.exe", If(FileName Is Nothing, Nothing, """" & FileName & """"))
     End Sub
