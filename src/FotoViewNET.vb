@@ -1,6 +1,5 @@
 Public Class FotoViewNET
     Dim Loc As Point
-    Dim uLoc As Point
     Dim FileName As String
     Dim ClArgs() As String = Environment.GetCommandLineArgs()
 
@@ -85,8 +84,6 @@ Public Class FotoViewNET
                 PictureBox.Location += CType(e.Location - CType(Loc, Size), Size)
             End If
         End If
-
-        uLoc = e.Location
     End Sub
     Private Sub Edit_Tbi_Click(sender As Object, e As EventArgs) Handles Edit_Tbi.Click, OpenInMspaintToolStripMenuItem.Click
         ' The quotes keep a path with spaces as one argument. With no file, Paint starts empty.
